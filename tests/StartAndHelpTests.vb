@@ -23,12 +23,11 @@ Public Class StartAndHelpTests
     Public Sub DraggingHelpsTextMovesTheWindow()
         Dim help As New Help()
         help.Show()
-        help.Location = New Point(100, 100)
         Dim start As Point = help.Location
         Cursor.Position = New Point(200, 150)
-        GetType(Control).GetMethod("OnMouseDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(help.Label1, {New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0)})
+        Raise(help.Label1, "OnMouseDown", New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0))
         Cursor.Position = New Point(250, 190)
-        GetType(Control).GetMethod("OnMouseMove", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(help.Label1, {New MouseEventArgs(MouseButtons.Left, 0, 0, 0, 0)})
+        Raise(help.Label1, "OnMouseMove", New MouseEventArgs(MouseButtons.Left, 0, 0, 0, 0))
         Assert.Equal(New Point(start.X + 50, start.Y + 40), help.Location)
         help.Close()
     End Sub

@@ -9,12 +9,16 @@ Module Ui
         End Get
     End Property
 
+    ''' <summary>Raises one of the control's events as Windows Forms does, through its On method.</summary>
+    Public Sub Raise(ByVal control As Control, ByVal onEvent As String, ByVal e As EventArgs)
+        GetType(Control).GetMethod(onEvent, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(control, {e})
+    End Sub
+
     ''' <summary>Raises what a left click on the control raises: Click, then MouseClick.</summary>
     Public Sub Click(ByVal control As Control)
         Dim e As New MouseEventArgs(MouseButtons.Left, 1, 1, 1, 0)
-        For Each name As String In {"OnClick", "OnMouseClick"}
-            GetType(Control).GetMethod(name, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(control, {e})
-        Next
+        Raise(control, "OnClick", e)
+        Raise(control, "OnMouseClick", e)
     End Sub
 
     ''' <summary>Pumps the message loop until the condition holds, for 20 seconds at most.</summary>
