@@ -102,13 +102,13 @@ Public Class Preview
             
         ' The converter writes AS_main.gtf_1.png next to the .dds, which is the file that is then
         ' displayed.
-        Dim Asci As String = IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Data\Tools\nconvert.exe") & " -out png " & Chr(34) & _
+        ' The converter's path goes apart from its arguments, so a space in the folder's path
+        ' cannot start another program.
+        Dim Asci As String = "-out png " & Chr(34) & _
         IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Data\Temp\AS_main.gtf_1.dds") & Chr(34)
-        Shell(Asci, AppWinStyle.Hide)  
-        ' Shell returns without waiting for the converter, so this pause is what gives it time to
-        ' write the PNG before the caller sets ImageLocation. It blocks the UI thread for a second
-        ' on every conversion.
-        Thread.Sleep(1000)
+        ' Waiting for the converter to end means the PNG is written before the caller sets
+        ' ImageLocation. It blocks the UI thread while the converter runs.
+        Process.Start(New ProcessStartInfo(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Data\Tools\nconvert.exe"), Asci) With {.WindowStyle = ProcessWindowStyle.Hidden}).WaitForExit()
     End Sub
     
     '//Close 
@@ -170,7 +170,7 @@ Public Class Preview
             Catch ex As Exception
             End Try
         End If
-        ' A missing PNG, for example from a conversion that had not finished, makes every tick
+        ' A missing PNG, for example from a conversion that failed, makes every tick
         ' retry the conversion.
         If Not IO.File.Exists(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Data\Temp\AS_main.gtf_1.png")) Then
             nconvert()
