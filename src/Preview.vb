@@ -104,11 +104,11 @@ Public Class Preview
         ' displayed.
         ' The converter's path goes apart from its arguments, so a space in the folder's path
         ' cannot start another program.
-        Dim Asci As String = "-out png " & Chr(34) & _
+        Dim Arguments As String = "-out png " & Chr(34) & _
         IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Data\Temp\AS_main.gtf_1.dds") & Chr(34)
         ' Waiting for the converter to end means the PNG is written before the caller sets
         ' ImageLocation. It blocks the UI thread while the converter runs.
-        Process.Start(New ProcessStartInfo(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Data\Tools\nconvert.exe"), Asci) With {.WindowStyle = ProcessWindowStyle.Hidden}).WaitForExit()
+        Process.Start(New ProcessStartInfo(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Data\Tools\nconvert.exe"), Arguments) With {.WindowStyle = ProcessWindowStyle.Hidden}).WaitForExit()
     End Sub
     
     '//Close 
